@@ -27,7 +27,7 @@ Partial Public Class Form1
         rtb2.Text = ""
         l_wc.Text = ""
 
-        rtb1.Paste()
+        rtb1.Paste(DataFormats.GetFormat(DataFormats.Text))
         rtb1.Text = Trim(rtb1.Text)
     End Sub
 
@@ -89,18 +89,15 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Returns the number of occurrences, but 1 when there are none.
+    ''' Returns the number of occurrences, 0 when there are none.
     ''' </summary>
     Function countthis(ByVal this As String, ByVal txt As String)
         Dim v, i
-        v = 1
+        v = 0
         i = 1
         While InStr(i, txt, this) <> 0
             i = InStr(i, txt, this) + 1
-
-            If InStr(i, txt, this) <> 0 Then
-                v = v + 1
-            End If
+            v = v + 1
         End While
 
         Return v
