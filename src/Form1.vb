@@ -54,7 +54,7 @@ Partial Public Class Form1
         s = Replace(s, """", "")
         s = Replace(s, Chr(10), " ")
         s = Replace(s, Chr(12), " ")
-        s = Replace(s, Chr(8), " ")
+        s = Replace(s, Chr(9), " ")
 
         ' Unbalanced brackets stop here, before anything is removed.
         If countthis("(", s) <> countthis(")", s) Then
@@ -67,7 +67,7 @@ Partial Public Class Form1
         Try
             While InStr(s, "(") <> 0
                 hp = InStr(i, s, "(")
-                lp = InStr(i + 1, s, ")")
+                lp = InStr(hp + 1, s, ")")
 
                 ' t runs from "(" through ")" inclusive: hp = 5, lp = 9 gives 5 characters.
                 t = Mid(s, hp, lp - (hp - 1))
@@ -83,8 +83,10 @@ Partial Public Class Form1
         While InStr(s, "  ") <> 0
             s = Replace(s, "  ", " ")
         End While
+        s = LTrim(s)
 
-        rtb1.Text = s
+        ' The end marker "<<<<" is left out, so that counting again gives the same number.
+        rtb1.Text = RTrim(Mid(s, 1, Len(s) - 4))
         l_wc.Text = "Word count = " & countthis(" ", s)
     End Sub
 

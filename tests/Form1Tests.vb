@@ -22,6 +22,8 @@ Public Class Form1Tests
             Press(f, "b_count")
             Assert.Equal("Word count = 57", f.Controls("l_wc").Text)
             Assert.Equal("( and )<<<" & vbLf & "(This block of text is 57 words)<<<" & vbLf, f.Controls("rtb2").Text)
+            Press(f, "b_count")
+            Assert.Equal("Word count = 57", f.Controls("l_wc").Text)
         End Using
     End Sub
 
