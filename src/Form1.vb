@@ -52,9 +52,9 @@ Partial Public Class Form1
         s = Replace(s, "!", "")
         s = Replace(s, "&", "")
         s = Replace(s, """", "")
-        s = Replace(s, Chr(10), " ")
-        s = Replace(s, Chr(12), " ")
-        s = Replace(s, Chr(9), " ")
+        s = Replace(s, vbLf, " ")
+        s = Replace(s, vbFormFeed, " ")
+        s = Replace(s, vbTab, " ")
 
         ' Unbalanced brackets stop here, before anything is removed.
         If countthis("(", s) <> countthis(")", s) Then
@@ -73,7 +73,7 @@ Partial Public Class Form1
                 t = Mid(s, hp, lp - (hp - 1))
                 ' Every copy of t is removed, not just this one.
                 s = Replace(s, t, "")
-                rtb2.Text += t & "<<<" & Chr(10)
+                rtb2.Text += t & "<<<" & vbLf
                 i = InStr(i, s, "(")
             End While
         Catch ex As Exception
